@@ -1,0 +1,46 @@
+Imports System.Data.OleDb
+Imports System.Configuration
+Imports System.Data
+Imports System.Web.UI.WebControls
+
+
+Public Class AddingPhone
+    Inherits System.Web.UI.Page
+
+    Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+
+    End Sub
+
+    Protected Sub Button1_Click(sender As Object, e As EventArgs) Handles bt_SubmitPhone.Click
+
+        Dim guidoraclePat = Guid.NewGuid()
+
+        Dim callphoto As String = Guid.NewGuid().ToString() + ".jpg"
+
+        Dim phonebook As OleDbConnection = New OleDbConnection(ConfigurationManager.ConnectionStrings("Phones").ConnectionString)
+
+        Dim query As String = "Insert into Phones(BrandName,PhoneName,Picture,PhoneVersion,DateRelease,Review) Values (@f1,@f2,@f3,@f4,@f5,@f6)"
+
+        Dim insert As OleDbCommand = New OleDbCommand(query, phonebook)
+
+        insert.CommandType = CommandType.Text
+
+        insert.Parameters.AddWithValue("@f1", tb_BrandName.Text)
+        insert.Parameters.AddWithValue("@f2", tb_PhoneName.Text)
+        insert.Parameters.AddWithValue("@f3", "Pictures/" & callphoto)
+        insert.Parameters.AddWithValue("@f4", dd_PhoneVersion.SelectedValue)
+        insert.Parameters.AddWithValue("@f5", tb_DateRelease.Text)
+        insert.Parameters.AddWithValue("@f6", tb_PhoneReview.Text)
+
+        Dim yourPath As String = Request.MapPath("Pictures")
+
+        fu_PhonePicture.SaveAs(yourPath & "/" & callphoto)
+
+        phonebook.Open()
+
+        insert.ExecuteNonQuery()
+
+        Response.Redirect("Thanks.aspx")
+
+    End Sub
+End Class
