@@ -1,0 +1,1 @@
+<%@ Page Language="C#" AutoEventWireup="false" CodeBehind="RSS-Feed.aspx.vb" Inherits="APhones2.RSS_Feed" %>
