@@ -74,9 +74,8 @@ Public Class Discussion
         ' The body comes through the HTML editor extender, so it is stored as markup, not plain
         ' text.
         cm.Parameters.AddWithValue("@f3", tb_DisDesc.Text)
-        ' Date.Today has no time part, so a topic posted at 14:30 stores midnight of that day, and
-        ' same-day posts tie on TimePost.
-        cm.Parameters.AddWithValue("@f4", Date.Today)
+        ' Date.Now keeps the time of day, so same-day posts still sort newest first on TimePost.
+        cm.Parameters.AddWithValue("@f4", Date.Now)
         cm.ExecuteNonQuery()
         '--------------------------------------------------------------------------------------------------------------------
         '--------------------------------------------------------------------------------------------------------------------
