@@ -27,18 +27,22 @@ Public Class AddingPhone
 
         insert.Parameters.AddWithValue("@f1", tb_BrandName.Text)
         insert.Parameters.AddWithValue("@f2", tb_PhoneName.Text)
-        insert.Parameters.AddWithValue("@f3", "Pictures/" & callphoto)
+        insert.Parameters.AddWithValue("@f3", If(fu_PhonePicture.HasFile, "Pictures/" & callphoto, DBNull.Value))
         insert.Parameters.AddWithValue("@f4", dd_PhoneVersion.SelectedValue)
         insert.Parameters.AddWithValue("@f5", tb_DateRelease.Text)
         insert.Parameters.AddWithValue("@f6", tb_PhoneReview.Text)
 
         Dim yourPath As String = Request.MapPath("Pictures")
 
-        fu_PhonePicture.SaveAs(yourPath & "/" & callphoto)
+        If fu_PhonePicture.HasFile Then fu_PhonePicture.SaveAs(yourPath & "/" & callphoto)
 
         phonebook.Open()
 
         insert.ExecuteNonQuery()
+
+        phonebook.Close()
+        insert.Dispose()
+        phonebook.Dispose()
 
         Response.Redirect("Thanks.aspx")
 

@@ -83,6 +83,9 @@ Public Class Register1
 
                 End If
 
+                ' Kept for a save that comes with no new picture.
+                ViewState("Picture") = reader("Picture")
+
             End If
 
             conb.Close()
@@ -114,7 +117,7 @@ Public Class Register1
         commandupdatepat.Parameters.AddWithValue("@f8", tb_Location.Text)
         commandupdatepat.Parameters.AddWithValue("@f9", tb_Email.Text)
 
-        commandupdatepat.Parameters.AddWithValue("@f10", "ProfilePictures/" & miniFile)
+        commandupdatepat.Parameters.AddWithValue("@f10", If(fp_Piture.HasFile, "ProfilePictures/" & miniFile, ViewState("Picture")))
         commandupdatepat.Parameters.AddWithValue("@f11", Page.User.Identity.Name)
 
         commandupdatepat.CommandType = CommandType.Text
@@ -122,7 +125,7 @@ Public Class Register1
 
         Dim customed As String = Request.MapPath("ProfilePictures")
 
-        fp_Piture.SaveAs(customed + "/" + miniFile)
+        If fp_Piture.HasFile Then fp_Piture.SaveAs(customed + "/" + miniFile)
 
         connpat2.Close()
         commandupdatepat.Dispose()

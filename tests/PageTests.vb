@@ -52,6 +52,11 @@ Public Class PageTests
         Next
         Assert.Contains("<option selected=""selected"" value=""Male"">", form)
         Assert.Contains("<option selected=""selected"" value=""Working"">", form)
+
+        ' Saved again with no new file, the profile keeps its picture.
+        visitor.Submit("bt_submitProfile", "tb_Country", "Ireland")
+        Assert.Contains("<td>Ireland</td>", visitor.Html)
+        Assert.Equal(picture, visitor.Bytes(Regex.Match(visitor.Html, "<img src=""(ProfilePictures/[^""]+)""").Groups(1).Value))
     End Sub
 
 End Class
