@@ -21,7 +21,7 @@ for _ in $(seq 120); do
 done
 [ -n "$url" ] || { cat "$site/start.log"; echo "the site did not start"; exit 1; }
 
-APHONES2_URL=$url dotnet test "$top/tests/APhones2.Tests.vbproj" -nologo 2>&1 | tee "$site/test.log"
+APHONES2_URL=$url APHONES2_DB=$site/App_Data/Phones.db dotnet test "$top/tests/APhones2.Tests.vbproj" -nologo 2>&1 | tee "$site/test.log"
 status=${PIPESTATUS[0]}
 sed -n 's/.*Failed: *\([0-9]*\), Passed: *\([0-9]*\),.*/\2 passed, \1 failed/p' "$site/test.log"
 exit "$status"

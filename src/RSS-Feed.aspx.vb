@@ -30,11 +30,13 @@ Public Class RSS_Feed
         Dim rowItem As SyndicationItem
         While readerIt.Read = True
             rowItem = New SyndicationItem()
-            ' A NULL PhoneName or Review cannot convert to String and stops the feed.
-            rowItem.Title = mkRssTxt(readerIt("PhoneName")) 'these are the important parts of the syndication item
-            rowItem.Summary = mkRssTxt(readerIt("Review")) 'these are the important parts of the syndication item
+            ' ToString turns a NULL PhoneName or Review into empty text.
+            rowItem.Title = mkRssTxt(readerIt("PhoneName").ToString()) 'these are the important parts of the syndication item
+            rowItem.Summary = mkRssTxt(readerIt("Review").ToString()) 'these are the important parts of the syndication item
             indivItems.Add(rowItem) 'in database and given the correct variables
         End While
+        readerIt.Close()
+        conn.Close()
         Feed.Items = indivItems 'add to feed
         Dim writer As XmlWriter 'use the writer to output the data to alert the browser that the is an XML file and will need to be treated as a string of XML. Watch out as the user can still view this RSS XML Feed as normal text
         writer = XmlWriter.Create(Response.OutputStream)

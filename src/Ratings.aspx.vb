@@ -39,6 +39,11 @@ Public Class Ratings
         'Execute the query 
         myOleDbCommand.ExecuteNonQuery()
 
+        myConnectionObject.Close()
+        myOleDbCommand2.Dispose()
+        myOleDbCommand.Dispose()
+        myConnectionObject.Dispose()
+
         lb_Ratings.Text = "Thanks you for adding your ratings"
     End Sub
 

@@ -30,6 +30,14 @@ Public Class PhoneTests
         Assert.Equal({phones(2), phones(1)}, items.Select(Function(item) item.Element("title").Value))
         Assert.Equal({"Review of " & phones(2), "Review of " & phones(1)}, items.Select(Function(item) item.Element("description").Value))
         Assert.EndsWith("/Default.aspx", feed.Descendants(XName.Get("link", "http://www.w3.org/2005/Atom")).Single().Attribute("href").Value)
+
+        ' A phone stored with no review still makes an item, with an empty description.
+        Dim unreviewed = "Unreviewed" & Guid.NewGuid().ToString("N")
+        Diagnostics.Process.Start("sqlite3", {Environment.GetEnvironmentVariable("APHONES2_DB"),
+                                  "INSERT INTO Phones(BrandName,PhoneName) VALUES('Acme','" & unreviewed & "')"}).WaitForExit()
+        Dim newest = XDocument.Parse(visitor.Open("RSS-Feed.aspx")).Descendants("item").First()
+        Assert.Equal(unreviewed, newest.Element("title").Value)
+        Assert.Equal("", newest.Element("description").Value)
     End Sub
 
 End Class
