@@ -13,8 +13,6 @@ Public Class AddingPhone
 
     Protected Sub Button1_Click(sender As Object, e As EventArgs) Handles bt_SubmitPhone.Click
 
-        Dim guidoraclePat = Guid.NewGuid()
-
         Dim callphoto As String = Guid.NewGuid().ToString() + ".jpg"
 
         Dim phonebook As OleDbConnection = New OleDbConnection(ConfigurationManager.ConnectionStrings("Phones").ConnectionString)
