@@ -11,7 +11,7 @@ Public Class AddingPhone
 
     End Sub
 
-    Protected Sub Button1_Click(sender As Object, e As EventArgs) Handles bt_SubmitPhone.Click
+    Protected Sub bt_SubmitPhone_Click(sender As Object, e As EventArgs) Handles bt_SubmitPhone.Click
 
         Dim callphoto As String = Guid.NewGuid().ToString() + ".jpg"
 

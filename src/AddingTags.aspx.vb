@@ -11,7 +11,7 @@ Public Class AddingTags
 
     End Sub
 
-    Protected Sub Button1_Click(sender As Object, e As EventArgs) Handles bt_SubTag.Click
+    Protected Sub bt_SubTag_Click(sender As Object, e As EventArgs) Handles bt_SubTag.Click
 
         Dim connpat As OleDbConnection = New OleDbConnection(ConfigurationManager.ConnectionStrings("Phones").ConnectionString)
         connpat.Open()

@@ -30,7 +30,7 @@ Public Class Discussion
     '--------------------------------------------------------------------------------------------------------------------
 
 
-    Protected Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt_DiscSubmit.Click
+    Protected Sub bt_DiscSubmit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt_DiscSubmit.Click
         '--------------------------------------------------------------------------------------------------------------------
         '--------------------------------------------------------------------------------------------------------------------
 

@@ -8,7 +8,7 @@ Public Class Ratings
 
     End Sub
 
-    Protected Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt_SubmitRatings.Click
+    Protected Sub bt_SubmitRatings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bt_SubmitRatings.Click
 
         Dim myConnectionObject As New OleDbConnection(ConfigurationManager.ConnectionStrings("Phones").ConnectionString)
         ' Open the connection... 
