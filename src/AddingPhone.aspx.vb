@@ -13,34 +13,34 @@ Public Class AddingPhone
 
     Protected Sub bt_SubmitPhone_Click(sender As Object, e As EventArgs) Handles bt_SubmitPhone.Click
 
-        Dim callphoto As String = Guid.NewGuid().ToString() + ".jpg"
+        Dim pictureName As String = Guid.NewGuid().ToString() + ".jpg"
 
-        Dim phonebook As OleDbConnection = New OleDbConnection(ConfigurationManager.ConnectionStrings("Phones").ConnectionString)
+        Dim conn As OleDbConnection = New OleDbConnection(ConfigurationManager.ConnectionStrings("Phones").ConnectionString)
 
         Dim query As String = "Insert into Phones(BrandName,PhoneName,Picture,PhoneVersion,DateRelease,Review) Values (@f1,@f2,@f3,@f4,@f5,@f6)"
 
-        Dim insert As OleDbCommand = New OleDbCommand(query, phonebook)
+        Dim insert As OleDbCommand = New OleDbCommand(query, conn)
 
         insert.CommandType = CommandType.Text
 
         insert.Parameters.AddWithValue("@f1", tb_BrandName.Text)
         insert.Parameters.AddWithValue("@f2", tb_PhoneName.Text)
-        insert.Parameters.AddWithValue("@f3", If(fu_PhonePicture.HasFile, "Pictures/" & callphoto, DBNull.Value))
+        insert.Parameters.AddWithValue("@f3", If(fu_PhonePicture.HasFile, "Pictures/" & pictureName, DBNull.Value))
         insert.Parameters.AddWithValue("@f4", dd_PhoneVersion.SelectedValue)
         insert.Parameters.AddWithValue("@f5", tb_DateRelease.Text)
         insert.Parameters.AddWithValue("@f6", tb_PhoneReview.Text)
 
-        Dim yourPath As String = Request.MapPath("Pictures")
+        Dim picturesPath As String = Request.MapPath("Pictures")
 
-        If fu_PhonePicture.HasFile Then fu_PhonePicture.SaveAs(yourPath & "/" & callphoto)
+        If fu_PhonePicture.HasFile Then fu_PhonePicture.SaveAs(picturesPath & "/" & pictureName)
 
-        phonebook.Open()
+        conn.Open()
 
         insert.ExecuteNonQuery()
 
-        phonebook.Close()
+        conn.Close()
         insert.Dispose()
-        phonebook.Dispose()
+        conn.Dispose()
 
         Response.Redirect("Thanks.aspx")
 

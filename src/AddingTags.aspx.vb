@@ -16,9 +16,9 @@ Public Class AddingTags
         Dim connpat As OleDbConnection = New OleDbConnection(ConfigurationManager.ConnectionStrings("Phones").ConnectionString)
         connpat.Open()
 
-        Dim addtagbook As String = "INSERT INTO TAGS(TagName) VALUES(@f1)"
+        Dim sql As String = "INSERT INTO TAGS(TagName) VALUES(@f1)"
 
-        Dim commandpat As OleDbCommand = New OleDbCommand(addtagbook, connpat)
+        Dim commandpat As OleDbCommand = New OleDbCommand(sql, connpat)
 
         commandpat.Parameters.AddWithValue("@f1", tb_addTag.Text)
 

@@ -16,15 +16,15 @@ Public Class RSS_Feed
         Dim Feed As New SyndicationFeed()
         Feed.Title = SyndicationContent.CreatePlaintextContent("Recent Updates to Phones")
         Feed.Description = SyndicationContent.CreatePlaintextContent("Recently Updated in the website")
-        ' A self link needs an absolute address, so okURL adds the scheme, host and port.
-        Feed.Links.Add(SyndicationLink.CreateSelfLink(New Uri(CStr(okURL("Default.aspx")))))
+        ' A self link needs an absolute address, so absoluteUrl adds the scheme, host and port.
+        Feed.Links.Add(SyndicationLink.CreateSelfLink(New Uri(CStr(absoluteUrl("Default.aspx")))))
         Feed.Language = "en-uk"
         Dim connstring = System.Configuration.ConfigurationManager.ConnectionStrings("Phones").ConnectionString
         Dim conn As New OleDbConnection(connstring)
         conn.Open()
         ' An empty table gives a feed with no items, not an error.
-        Dim tenLeast As String = "SELECT TOP 2 * from Phones ORDER BY ID DESC"
-        Dim cmdGet As OleDbCommand = New OleDbCommand(tenLeast, conn)
+        Dim newestTwo As String = "SELECT TOP 2 * from Phones ORDER BY ID DESC"
+        Dim cmdGet As OleDbCommand = New OleDbCommand(newestTwo, conn)
         Dim readerIt As OleDbDataReader = cmdGet.ExecuteReader
         Dim indivItems As List(Of SyndicationItem) = New List(Of SyndicationItem) 'the list of indiviual items that are selected from the database
         Dim rowItem As SyndicationItem
@@ -51,7 +51,7 @@ Public Class RSS_Feed
         'This is neater than writing it everytime to get the correct text type for the RSSFeed type
         Return SyndicationContent.CreatePlaintextContent(someString) 'correct type for XML nodes :)
     End Function
-    Private Function okURL(ByVal urlStr As String)
+    Private Function absoluteUrl(ByVal urlStr As String)
         'this saves time in each of the above feeds and the user
         Return (Request.Url.GetLeftPart(UriPartial.Authority) + ResolveUrl(urlStr))
     End Function

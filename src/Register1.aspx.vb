@@ -11,18 +11,18 @@ Public Class Register1
 
         If Not IsPostBack Then
 
-            Dim vc As String = ConfigurationManager.ConnectionStrings("Phones").ConnectionString
+            Dim connstring As String = ConfigurationManager.ConnectionStrings("Phones").ConnectionString
             Dim reader As OleDbDataReader
-            Dim conb As OleDbConnection = New OleDbConnection(vc)
+            Dim conn As OleDbConnection = New OleDbConnection(connstring)
 
-            Dim validatelogon As String = "SELECT * FROM PROFILE WHERE UserName=@f1"
+            Dim selectprofile As String = "SELECT * FROM PROFILE WHERE UserName=@f1"
 
-            Dim commandpat As OleDbCommand = New OleDbCommand(validatelogon, conb)
+            Dim commandpat As OleDbCommand = New OleDbCommand(selectprofile, conn)
             commandpat.CommandType = CommandType.Text
 
             commandpat.Parameters.AddWithValue("@f1", Page.User.Identity.Name)
 
-            conb.Open()
+            conn.Open()
             reader = commandpat.ExecuteReader()
 
             If reader.HasRows Then
@@ -88,8 +88,8 @@ Public Class Register1
 
             End If
 
-            conb.Close()
-            conb.Dispose()
+            conn.Close()
+            conn.Dispose()
 
         End If
 
@@ -98,14 +98,14 @@ Public Class Register1
 
     Protected Sub bt_submitProfile_Click(sender As Object, e As EventArgs) Handles bt_submitProfile.Click
 
-        Dim connpat2 As OleDbConnection = New OleDbConnection(ConfigurationManager.ConnectionStrings("Phones").ConnectionString)
-        connpat2.Open()
+        Dim connpat As OleDbConnection = New OleDbConnection(ConfigurationManager.ConnectionStrings("Phones").ConnectionString)
+        connpat.Open()
 
         Dim updateprofile As String = "UPDATE PROFILE SET SurName=@f1,OtherName=@f2,Gender=@f3,Status=@f4,Birthday=@f5,PreviousPhone=@f6,Country=@f7,Location=@f8,Email=@9,Picture=@f10 WHERE UserName=@f11"
 
-        Dim commandupdatepat As OleDbCommand = New OleDbCommand(updateprofile, connpat2)
+        Dim commandupdatepat As OleDbCommand = New OleDbCommand(updateprofile, connpat)
 
-        Dim miniFile As String = Guid.NewGuid().ToString() + ".jpg"
+        Dim pictureName As String = Guid.NewGuid().ToString() + ".jpg"
 
         commandupdatepat.Parameters.AddWithValue("@f1", tb_Surname.Text)
         commandupdatepat.Parameters.AddWithValue("@f2", tb_Othername.Text)
@@ -117,19 +117,19 @@ Public Class Register1
         commandupdatepat.Parameters.AddWithValue("@f8", tb_Location.Text)
         commandupdatepat.Parameters.AddWithValue("@f9", tb_Email.Text)
 
-        commandupdatepat.Parameters.AddWithValue("@f10", If(fp_Piture.HasFile, "ProfilePictures/" & miniFile, ViewState("Picture")))
+        commandupdatepat.Parameters.AddWithValue("@f10", If(fp_Piture.HasFile, "ProfilePictures/" & pictureName, ViewState("Picture")))
         commandupdatepat.Parameters.AddWithValue("@f11", Page.User.Identity.Name)
 
         commandupdatepat.CommandType = CommandType.Text
         commandupdatepat.ExecuteNonQuery()
 
-        Dim customed As String = Request.MapPath("ProfilePictures")
+        Dim picturesPath As String = Request.MapPath("ProfilePictures")
 
-        If fp_Piture.HasFile Then fp_Piture.SaveAs(customed + "/" + miniFile)
+        If fp_Piture.HasFile Then fp_Piture.SaveAs(picturesPath + "/" + pictureName)
 
-        connpat2.Close()
+        connpat.Close()
         commandupdatepat.Dispose()
-        connpat2.Dispose()
+        connpat.Dispose()
 
         Response.Redirect("Profile.aspx?UserName=" & [User].Identity.Name)
 
