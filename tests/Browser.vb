@@ -41,15 +41,15 @@ Public Class Browser
         Return Post(values)
     End Function
 
-    Public Sub SignIn(ByVal user As String, Optional ByVal password As String = Nothing)
+    Public Sub SignIn(ByVal user As String)
         Open("Login.aspx")
-        Submit("LoginButton", "UserName", user, "Password", If(password, user & "-pass"))
+        Submit("LoginButton", "UserName", user, "Password", user & "-pass")
     End Sub
 
     ''' <summary>Adds a phone through AddingPhone.aspx and returns its ID, read off Default.aspx.</summary>
-    Public Function AddPhone(ByVal phone As String, Optional ByVal picture As Byte() = Nothing) As String
+    Public Function AddPhone(ByVal phone As String) As String
         Open("AddingPhone.aspx")
-        Submit("bt_SubmitPhone", "tb_BrandName", "Acme", "tb_PhoneName", phone, "fu_PhonePicture", If(picture, New Byte() {1, 2, 3}),
+        Submit("bt_SubmitPhone", "tb_BrandName", "Acme", "tb_PhoneName", phone, "fu_PhonePicture", New Byte() {1, 2, 3},
                "dd_PhoneVersion", "Android", "tb_DateRelease", "2026-12-01", "tb_PhoneReview", "Review of " & phone)
         Return Regex.Match(Open("Default.aspx"), phone & "</td>.*?PhonesDetails.aspx\?ID=(\d+)").Groups(1).Value
     End Function
